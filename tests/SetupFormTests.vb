@@ -36,7 +36,6 @@ Public Class SetupFormTests
         Assert.Equal("0", Field(Form, "ClickEdit").Text)
         Assert.Equal("\Application\dorsavan\bm.reg", Field(Form, "RegBox").Text)
         Form.Close()
-        Form.Close()
     End Sub
 
     <Fact>
