@@ -35,7 +35,8 @@ Public Class SetupForm
 
 				' A "REGEDIT4" header and a blank line must come before the key section. Every
 				' value is written as a quoted string, booleans as the "True"/"False" text from
-				' CStr, the same as the registry calls above.
+				' CStr, the same as the registry calls above. A .reg string takes a backslash as an
+				' escape, so those in the paths are doubled.
 				Dim sb As New StringBuilder("REGEDIT4")
 
 				sb.Append(ControlChars.CrLf)
@@ -52,7 +53,7 @@ Public Class SetupForm
 				sb.Append(ControlChars.CrLf)
 				sb.Append("""BeepOnScan""=""" + CStr(BeepOnScanCheck.Checked) + """")
 				sb.Append(ControlChars.CrLf)
-				sb.Append("""SoundsPath""=""" + SoundsPathEdit.Text + """")
+				sb.Append("""SoundsPath""=""" + SoundsPathEdit.Text.Replace("\", "\\") + """")
 				sb.Append(ControlChars.CrLf)
 				sb.Append("""MobileNum""=""" + MobileNumEdit.Text + """")
 				sb.Append(ControlChars.CrLf)
@@ -60,7 +61,7 @@ Public Class SetupForm
 				sb.Append(ControlChars.CrLf)
 				sb.Append("""Host""=""" + HostEdit.Text + """")
 				sb.Append(ControlChars.CrLf)
-				sb.Append("""RegFile""=""" + RegBox.Text + """")
+				sb.Append("""RegFile""=""" + RegBox.Text.Replace("\", "\\") + """")
 				' File.Create overwrites any earlier file at this path.
 				Using stream As IO.FileStream = IO.File.Create(RegBox.Text)
 					' ASCII gives one byte per character, so sb.Length is also the byte count; any

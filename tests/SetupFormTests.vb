@@ -45,6 +45,7 @@ Public Class SetupFormTests
         Field(Form, "HostEdit").Text = "terminal-host"
         Field(Form, "WriteLogCheck").Checked = True
         Field(Form, "ClickEdit").Text = "3"
+        Field(Form, "SoundsPathEdit").Text = "\Application\dorsavan\sounds"
         Field(Form, "RegBox").Text = RegFile
         Field(Form, "OkButton").PerformClick()
 
@@ -57,7 +58,7 @@ Public Class SetupFormTests
         Again.Close()
         Assert.Equal("REGEDIT4" & vbCrLf & vbCrLf & "[HKEY_CURRENT_USER\Software\DorsavanPocket]" & vbCrLf &
                      """ClickCount""=""3""" & vbCrLf & """BeepTime""=""200""" & vbCrLf & """BeepFrequency""=""2670""" & vbCrLf &
-                     """WriteLog""=""True""" & vbCrLf & """BeepOnScan""=""True""" & vbCrLf & """SoundsPath""=""""" & vbCrLf &
+                     """WriteLog""=""True""" & vbCrLf & """BeepOnScan""=""True""" & vbCrLf & """SoundsPath""=""\\Application\\dorsavan\\sounds""" & vbCrLf &
                      """MobileNum""=""1""" & vbCrLf & """Port""=""13000""" & vbCrLf & """Host""=""terminal-host""" & vbCrLf &
                      """RegFile""=""" & RegFile & """", IO.File.ReadAllText(RegFile))
     End Sub
