@@ -22,7 +22,7 @@ Module UtilModule
 
     End Sub
 
-    Public Sub OpenOrCreateSubKeyRegistry(ByVal iphKey As IntPtr, ByVal ValueName As String, ByRef iphNewHKey As IntPtr)
+    Public Sub OpenOrCreateSubKeyRegistry(ByVal iphKey As IntPtr, ByVal SubKeyName As String, ByRef iphNewHKey As IntPtr)
 
         Dim nCurIndex As Integer = 0
         Dim strCurKeyName As String = ""
@@ -31,8 +31,8 @@ Module UtilModule
         ' The search ends at the first nonzero return or after index 30, so only the first 31
         ' subkeys are checked before falling back to creating the key.
         Do While (Win32.W32EnumerateKey(iphKey, nCurIndex, strCurKeyName) = 0)
-            If strCurKeyName = ValueName Then
-                Win32.W32RegOpenKey(iphKey, ValueName, 0, 0, iphNewHKey)
+            If strCurKeyName = SubKeyName Then
+                Win32.W32RegOpenKey(iphKey, SubKeyName, 0, 0, iphNewHKey)
                 Return
             End If
             nCurIndex += 1
@@ -41,7 +41,7 @@ Module UtilModule
             End If
         Loop
 
-        Win32.W32RegCreateKey(iphKey, ValueName, 0, "", 0, 0, "", iphNewHKey, nReturnCode)
+        Win32.W32RegCreateKey(iphKey, SubKeyName, 0, "", 0, 0, "", iphNewHKey, nReturnCode)
 
     End Sub
 
