@@ -52,13 +52,12 @@ Module UtilModule
         Value = _Default
 
         Dim strResult As String
-        Dim nReturnCode As Integer
 
         Dim hSWKey As IntPtr = New IntPtr(&H80000001)
 
-        nReturnCode = Win32.W32RegOpenKey(hSWKey, "Software", 0, 0, hSWKey)
+        Win32.W32RegOpenKey(hSWKey, "Software", 0, 0, hSWKey)
 
-        nReturnCode = Win32.W32RegOpenKey(hSWKey, "DorsavanPocket", 0, 0, hSWKey)
+        Win32.W32RegOpenKey(hSWKey, "DorsavanPocket", 0, 0, hSWKey)
 
         If Win32.W32RegQueryString(hSWKey, ValueName, strResult) = 0 Then Value = strResult
 
